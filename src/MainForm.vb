@@ -396,13 +396,15 @@ Public Class MainForm
     End Sub
 
     Private Sub chkTopMost_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkTopMost.CheckedChanged
+        ' ShowInTaskbar comes first: changing it recreates the window, and under Mono that runs
+        ' Form2_Load again, which sets TopMost.
         If chkTopMost.Checked Then
-            Me.TopMost = True
             ' While kept on top, the window also leaves the taskbar.
             Me.ShowInTaskbar = False
+            Me.TopMost = True
         Else
-            Me.TopMost = False
             Me.ShowInTaskbar = True
+            Me.TopMost = False
         End If
     End Sub
 

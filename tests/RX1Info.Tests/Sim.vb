@@ -48,6 +48,12 @@ Module Sim
         End While
     End Sub
 
+    '''<summary>Calls a member that the program keeps private, as the system or the tray would.</summary>
+    Public Function Invoke(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Return target.GetType().GetMethod(name, flags).Invoke(target, args)
+    End Function
+
     Public Function Tab(f As MainForm, i As Integer) As StatForm
         Return CType(f.TabControl.TabPages(i).Controls(0), StatForm)
     End Function
