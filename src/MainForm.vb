@@ -105,8 +105,9 @@ Public Class MainForm
     Private Sub LoadRegistryKey()
         Dim rkSubKey As RegistryKey
 
-        ' The starting UI culture is kept so that choosing Default can restore it later.
-        UICultureSetting = CultureInfo.CurrentUICulture
+        ' The starting UI culture is kept so that choosing Default can restore it later. Under Mono
+        ' this runs again when the window is recreated, and must not take a chosen culture then.
+        If UICultureSetting Is Nothing Then UICultureSetting = CultureInfo.CurrentUICulture
         rkSubKey = Registry.CurrentUser.OpenSubKey("Software\RX1-Information\LANG", False)
 
         If rkSubKey Is Nothing Then

@@ -101,7 +101,7 @@ Public Class JobTests
         Dim first = Sim.Tab(Form, 0)
         Sim.Cups("cupsdisable", queue)
         Try
-            Sim.Cups("lp", "-d " & queue & " /etc/hostname")
+            Sim.Cups("lp", "-d " & queue & " " & Sim.DataPath)
             Dim data = Sim.Printer()
             data("status") = "0x20001"
             Sim.WriteData(data)

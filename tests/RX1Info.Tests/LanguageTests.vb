@@ -69,6 +69,8 @@ Public Class LanguageTests
     Public Sub DefaultRestoresTheStartingCultureAndStoresAnEmptyCode()
         Form = Sim.Open()
         Form.GermanToolStripMenuItem.PerformClick()
+        ' Always on top recreates the window, which under Mono loads the form again.
+        Form.chkTopMost.Checked = False
         Form.DefaultToolStripMenuItem.PerformClick()
         AssertShows("", Starting)
         Assert.Equal("", Stored())
