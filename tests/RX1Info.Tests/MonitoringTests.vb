@@ -30,9 +30,10 @@ Public Class MonitoringTests
         Next
         queues.Reverse()
         Assert.Equal(queues, tabs)
+        Assert.Contains("OfficePrinter", Drawing.Printing.PrinterSettings.InstalledPrinters.Cast(Of String)())
         Dim first = Sim.Tab(Form, 0)
         Dim data = If(GetCvPort.GetPortName(queues(0)) = Sim.PortA, a, b)
-        Assert.Equal(StatusText(data("status")), first.txtStatus.Text)
+        Assert.Equal(If(data Is a, Res.txtStatPaperEnd, Res.txtStatIdle), first.txtStatus.Text)
         Assert.Equal(If(data Is a, Res.txtStatusInf_MediaEnd, ""), first.lblStatusExplain.Text)
         Assert.Equal(If(data Is a, Res.txtMediaSize_6x8, Res.txtMediaSize_8x10), first.lblMedia.Text)
         Dim offset = CInt(data("offset"))
@@ -48,8 +49,4 @@ Public Class MonitoringTests
         Sim.Pump(1100)
         Assert.Equal(Res.txtStatDoorOpen, first.txtStatus.Text)
     End Sub
-
-    Private Function StatusText(code As String) As String
-        Return If(code = "0x10008", Res.txtStatPaperEnd, Res.txtStatIdle)
-    End Function
 End Class
