@@ -150,6 +150,7 @@ Public Class MainForm
                 Exit For
             End If
         Next
+        colFonts.Dispose()
 
         CurrentThread.CurrentUICulture = ci
         Return bFound
@@ -229,7 +230,13 @@ Public Class MainForm
         ReDim Preserve InfoPrinters(0)
         SelectedTab = 0
         PrinterNum = 0
+        ' The removed pages are disposed with their StatForms, so no window handles are left behind.
+        Dim OldPages(TabControl.TabPages.Count - 1) As TabPage
+        CType(TabControl.TabPages, ICollection).CopyTo(OldPages, 0)
         Me.TabControl.TabPages.Clear()
+        For Each OldPage As TabPage In OldPages
+            OldPage.Dispose()
+        Next
         For Each PrinterName As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
             Dim Found As Boolean
             Dim PortName As String
@@ -327,6 +334,7 @@ Public Class MainForm
         ' The size is reduced by 1 so the right and bottom edges of the 1-pixel pen land inside
         ' the client area. A 499x553 client gets a frame from 0,0 to 498,552.
         e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, Me.ClientSize.Width - 1, Me.ClientSize.Height - 1))
+        borderPen.Dispose()
     End Sub
 
     Private Sub SystemEvents_PowerModeChanged(sender As Object, e As PowerModeChangedEventArgs)

@@ -34,6 +34,7 @@ Public Class JobTests
             Assert.Equal(3, Form.TabControl.TabCount)
             Assert.Equal({True, False, False}, Polling())
             Assert.False(before.Enable)
+            Assert.True(before.IsDisposed)
         Finally
             Sim.Cups("lpadmin", "-x SimPrinterA2")
         End Try
