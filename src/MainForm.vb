@@ -38,7 +38,7 @@ Public Class MainForm
     ''' SetDisplayFont and SetControlText read the culture. ToolStripChecked then reads
     ''' CultureSetting.
     ''' </summary>
-    Private Sub Form2_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub MainForm_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         '//// 実行環境に応じて下位クラスを生成 //////////////////////////////////////////////////////////////////////////////////////////////
         If CheckEnvironment() = 32 Then : PrgEnv = New ClassForEnvironment32
@@ -92,7 +92,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub Form2_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub MainForm_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         ' Pending messages, such as painting, are handled before the printers are probed.
         Application.DoEvents()
         Call MakePages()
@@ -406,7 +406,7 @@ Public Class MainForm
 
     Private Sub chkTopMost_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkTopMost.CheckedChanged
         ' ShowInTaskbar comes first: changing it recreates the window, and under Mono that runs
-        ' Form2_Load again, which sets TopMost.
+        ' MainForm_Load again, which sets TopMost.
         If chkTopMost.Checked Then
             ' While kept on top, the window also leaves the taskbar.
             Me.ShowInTaskbar = False
