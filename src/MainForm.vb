@@ -417,12 +417,12 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub DispLangChnage(ByVal cultre As String)
+    Private Sub DispLangChange(ByVal culture As String)
 
         ' An empty string means Default. It is saved as empty, and LoadRegistryKey maps empty back
         ' to Default on the next start.
-        If cultre <> "" Then
-            CurrentThread.CurrentUICulture = New CultureInfo(cultre)
+        If culture <> "" Then
+            CurrentThread.CurrentUICulture = New CultureInfo(culture)
         Else
             CurrentThread.CurrentUICulture = UICultureSetting
         End If
@@ -437,7 +437,7 @@ Public Class MainForm
 
         ' CreateSubKey opens the key if it exists and creates it otherwise.
         Dim rkSubKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\RX1-Information\LANG")
-        rkSubKey.SetValue("string", cultre)
+        rkSubKey.SetValue("string", culture)
         rkSubKey.Close()
 
     End Sub
@@ -446,70 +446,70 @@ Public Class MainForm
 
         ToolStripChecked(False, sender)
 
-        DispLangChnage("")
+        DispLangChange("")
 
     End Sub
 
     Private Sub ChineseSimplifiedToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ChineseSimplifiedToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("zh-CN")
+        DispLangChange("zh-CN")
 
     End Sub
 
     Private Sub ChineseTraditionalToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ChineseTraditionalToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("zh-TW")
+        DispLangChange("zh-TW")
 
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("en-US")
+        DispLangChange("en-US")
 
     End Sub
 
     Private Sub FrenchToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FrenchToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("fr-FR")
+        DispLangChange("fr-FR")
 
     End Sub
 
     Private Sub GermanToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GermanToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("de-DE")
+        DispLangChange("de-DE")
 
     End Sub
 
     Private Sub JapaneseToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles JapaneseToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("ja-JP")
+        DispLangChange("ja-JP")
 
     End Sub
 
     Private Sub KoreanToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles KoreanToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("ko-KR")
+        DispLangChange("ko-KR")
 
     End Sub
 
     Private Sub RussianToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RussianToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("ru-RU")
+        DispLangChange("ru-RU")
 
     End Sub
 
     Private Sub SpanishToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SpanishToolStripMenuItem.Click
         ToolStripChecked(False, sender)
 
-        DispLangChnage("es-ES")
+        DispLangChange("es-ES")
 
     End Sub
 
