@@ -118,7 +118,7 @@ Public Class StatForm
     Private Sub GetInformation1()
         Dim intState As Integer
         Dim Media_ID As Integer
-        Dim intWork1 As Integer
+        Dim intOffset As Integer
         Dim strTmp As String
         ' This 255-character buffer of null characters is passed to the calls below, and text is
         ' read back out of it.
@@ -159,11 +159,11 @@ Public Class StatForm
         '印刷可能なメディアタイプの場合のみメディアカウンタを表示
         If (Media_ID >= 200 And Media_ID <= 510) Then
             'メディアカウンタのオフセットを取得
-            intWork1 = CyStat.PrgEnv.GetMediaCountOffset(PortNum)
+            intOffset = CyStat.PrgEnv.GetMediaCountOffset(PortNum)
             ' Any negative offset is replaced by 50, so the subtractions below always use a
             ' non-negative offset.
-            If intWork1 <= -1 Then          'オフセットが-1のケース。（ROM書き込みをしていないPrinterの場合に発生）
-                intWork1 = 50
+            If intOffset <= -1 Then          'オフセットが-1のケース。（ROM書き込みをしていないPrinterの場合に発生）
+                intOffset = 50
             End If
 
             'メディアカウンタを取得
@@ -171,8 +171,8 @@ Public Class StatForm
             ' The offset is subtracted from the raw counter and the result is floored at 0. A
             ' counter of 68 with an offset of 50 shows 18; a counter of 40 shows 0.
             If intState >= 0 Then
-                If intState >= intWork1 Then
-                    intState = (intState - intWork1)
+                If intState >= intOffset Then
+                    intState = (intState - intOffset)
                 Else
                     intState = 0
                 End If
@@ -184,8 +184,8 @@ Public Class StatForm
             intState = CyStat.PrgEnv.GetInitialMediaCount(PortNum)
             ' A raw initial count below the offset, including a negative error return, shows "---"
             ' rather than a negative number.
-            If intState >= intWork1 Then
-                intState = (intState - intWork1)
+            If intState >= intOffset Then
+                intState = (intState - intOffset)
                 lblMediaInitialCounter.Text = Str(intState)
             Else
                 lblMediaInitialCounter.Text = "---"
