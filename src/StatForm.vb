@@ -5,9 +5,9 @@ Public Class StatForm
         Public status As String
         Public detail As Integer
 
-        Public Sub setString(ByVal s1 As String, ByVal s2 As Integer)
-            status = s1
-            detail = s2
+        Public Sub setString(ByVal newStatus As String, ByVal newDetail As Integer)
+            status = newStatus
+            detail = newDetail
         End Sub
     End Structure
 
