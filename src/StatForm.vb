@@ -306,7 +306,7 @@ Public Class StatForm
         End If
 
         'CWDバージョン表示が２行になる場合のラベルとテキストの設定を行う
-        If lblCWDVer300.Text.Length >= (24) Then
+        If lblCWDVer300.Text.Length >= 24 Then
             ' Versions of 24 or more characters are split after the 24th character and aligned
             ' top-left in the taller label, so a 30-character version becomes 24 plus 6. Shorter
             ' ones go back to height 16 and centred, which undoes an earlier split layout.
@@ -319,7 +319,7 @@ Public Class StatForm
             lblCWDVer300.Height = 16
             lblCWDVer300.TextAlign = ContentAlignment.MiddleCenter
         End If
-        If lblCWDVer600.Text.Length >= (24) Then
+        If lblCWDVer600.Text.Length >= 24 Then
             lblCWDVer600.Top = 12
             lblCWDVer600.Height = 32
             lblCWDVer600.Text = Mid(lblCWDVer600.Text, 1, 24) & vbCrLf & Mid(lblCWDVer600.Text, 25)
@@ -642,7 +642,7 @@ Public Class StatForm
     ''' <param name="font_name">フォント名</param>
     ''' <returns>成功:True 失敗:False</returns>
     ''' <remarks></remarks>
-    Private Overloads Function SetControlFont(ByVal font_name As String) As Boolean
+    Private Function SetControlFont(ByVal font_name As String) As Boolean
         ' The font is checked before any control changes. So False leaves every font as it was and
         ' lets the caller try the next name.
         If MainForm.CheckExistFont(font_name) = False Then
